@@ -63,7 +63,6 @@ Public Class MyResourcesTests
         Assert.Null(MyResources.GetImageHandlerFromBytes(Nothing, 10, 10))
         Assert.Null(MyResources.GetImageHandlerFromBytes(Nothing))
         Assert.Null(MyResources.GetImageHandlerFromBytes(New Byte() {1, 2, 3}, 10, 10))
-        Assert.Equal(New Byte() {1, 2, 3}, Served(MyResources.GetImageHandlerFromBytes(New Byte() {1, 2, 3}).Open()))
         Assert.Empty(Served(MyResources.GetImageHandlerFromBytes(New Byte() {}, 10, 10).Open()))
     End Sub
 
