@@ -22,13 +22,14 @@ Public Module Extensions
         If (Not image Is Nothing) AndAlso (image.Length > 0) Then
             Try
                 Using s = New IO.MemoryStream(image)
-                    Dim imageFile As Drawing.Image = Drawing.Image.FromStream(s)
-                    ' Only shrinks, and a bound of 0 or less means no limit on that side. An
-                    ' 800x600 image with width 200 and height 0 is resized, while 150x100 with
-                    ' bounds 200x200 returns the original bytes.
-                    If (width > 0 AndAlso imageFile.Width > width) OrElse (height > 0 AndAlso imageFile.Height > height) Then
-                        image = Images.ResizeAs(s, format, width, height)
-                    End If
+                    Using imageFile As Drawing.Image = Drawing.Image.FromStream(s)
+                        ' Only shrinks, and a bound of 0 or less means no limit on that side. An
+                        ' 800x600 image with width 200 and height 0 is resized, while 150x100 with
+                        ' bounds 200x200 returns the original bytes.
+                        If (width > 0 AndAlso imageFile.Width > width) OrElse (height > 0 AndAlso imageFile.Height > height) Then
+                            image = Images.ResizeAs(s, format, width, height)
+                        End If
+                    End Using
                 End Using
 
             Catch
