@@ -73,8 +73,7 @@ Public Class MyResources
     ''' A load that returns Nothing gives a Nothing handle through GetImageHandlerFromBytes.
     ''' </summary>
     Public Shared Function GetImageHandler(image As EmbeddedResources.MyResourcesImages, width As Integer, height As Integer) As ImageResourceHandle
-        Dim byt As Byte() = GetImageAsByte(image)
-        Return GetImageHandlerFromBytes(byt, width, height)
+        Return GetImageHandlerFromBytes(GetImageAsByte(image), width, height)
     End Function
 
     ''' <summary>
@@ -97,9 +96,7 @@ Public Class MyResources
     Private Shared Function GetHandle(file As String) As Gizmox.WebGUI.Common.Resources.AssemblyResourceHandle
         ' A new handle is built on each call against the assembly running this code, so the
         ' named file must be embedded in that same assembly.
-        Dim resource As New Gizmox.WebGUI.Common.Resources.AssemblyResourceHandle(ass, file)
-        Return resource
-
+        Return New Gizmox.WebGUI.Common.Resources.AssemblyResourceHandle(ass, file)
     End Function
     ''' <summary>
     ''' Dado um array de bytes, cria um ficheiro temporario e retorna o path absoluto do ficheiro temporario
